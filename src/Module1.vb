@@ -45,5 +45,17 @@ Module Module1
 
     '保存设定值并切换插件
     Sub SaveQuit()
+        IO.File.WriteAllLines("VRay.ini", New String() {"vr_ver=" & vr_ver, "max_ver=" & max_ver, "os_ver=" & os_ver, _
+            "vray=" & vray, "language=" & language, "wareno=" & wareno})
+
+        '开启时复制所选语言的插件文件到plugins, 关闭时删除
+        For Each file As String In IO.Directory.GetFiles(IO.Path.Combine("VRay", language))
+            Dim target As String = IO.Path.Combine("plugins", IO.Path.GetFileName(file))
+            If vray = "on" Then
+                IO.File.Copy(file, target, True)
+            Else
+                IO.File.Delete(target)
+            End If
+        Next
     End Sub
 End Module
