@@ -3,11 +3,9 @@ Imports System.Drawing.Text '导入绘图工具包
 Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '窗体及控件的背景透明
-        Dim ctlStyles As ControlStyles
         ' Must be set before BackColor is made transparent below; otherwise that assignment
         ' throws.
-        ctlStyles = ControlStyles.SupportsTransparentBackColor
-        Me.SetStyle(ctlStyles, True)
+        Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         Me.BackColor = Color.Transparent
         ' Parenting to the picture lets the transparent background show the image. Both radio
         ' buttons move together, so they stay one exclusive group.

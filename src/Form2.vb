@@ -2,10 +2,8 @@ Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '窗体及控件的背景透明
-        Dim ctlStyles As ControlStyles
         ' Must precede making BackColor transparent; otherwise that assignment throws.
-        ctlStyles = ControlStyles.SupportsTransparentBackColor
-        Me.SetStyle(ctlStyles, True)
+        Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         Me.BackColor = Color.Transparent
 
         vray_on.Parent = PictureBox1
